@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbSingleMaps As System.Windows.Forms.RadioButton
+    Friend WithEvents cbMappacks As System.Windows.Forms.RadioButton
+    Friend WithEvents cbFHPack As System.Windows.Forms.RadioButton
+    Friend WithEvents cbFH_FHSW As System.Windows.Forms.RadioButton
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents rbRAR As System.Windows.Forms.RadioButton
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsslLevel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsslLevelFolder As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsslServerListText As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents pbServer As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents rbAll As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExe As System.Windows.Forms.RadioButton
+    Friend WithEvents fdbI As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents wbDebug2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents tpServer As System.Windows.Forms.TabPage
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents btPlayBF As System.Windows.Forms.Button
+    Friend WithEvents fdb2 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents pbFH As System.Windows.Forms.PictureBox
+    Friend WithEvents pbDORVALIN As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCALRIVO As System.Windows.Forms.PictureBox
+    Friend WithEvents tsmiPlay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cbFTP As System.Windows.Forms.CheckBox
+    Friend WithEvents tsmiFH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbEAPatch As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSoundpacks As System.Windows.Forms.RadioButton
+    Friend WithEvents fbd3 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents btChooseDecompressFolder As System.Windows.Forms.Button
+    Friend WithEvents tbDecompressed As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents btDownFolder As System.Windows.Forms.Button
+    Friend WithEvents tbDownload As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btLang As System.Windows.Forms.Button
+    Friend WithEvents bwLookForExistingFiles As System.ComponentModel.BackgroundWorker
+    Friend WithEvents lvInstalled As System.Windows.Forms.ListView
+    Friend WithEvents chFile1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btUpdatePB As System.Windows.Forms.Button
+    Friend WithEvents tpDebugging As System.Windows.Forms.TabPage
+    Friend WithEvents tbDebug As System.Windows.Forms.TextBox
+    Friend WithEvents ilsFile As System.Windows.Forms.ImageList
+    Friend WithEvents pnServer As System.Windows.Forms.Panel
+    Friend WithEvents tmRun As System.Windows.Forms.Timer
+End Class
