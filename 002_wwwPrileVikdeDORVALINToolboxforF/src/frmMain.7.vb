@@ -315,7 +315,7 @@ error_:
         tbDebug.Text = "Error: " & Err.Description & vbCrLf & tbDebug.Text
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPDH3.Click, pbPDH2.Click, pbPDH.Click
+    Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbCALRIVO3.Click, pbCALRIVO2.Click, pbCALRIVO.Click
         On Error GoTo error_
         tcToolbox.SelectTab(4)
         wbToolbox.Navigate("http://www.maker-site.example")
