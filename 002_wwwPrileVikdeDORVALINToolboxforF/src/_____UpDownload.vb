@@ -215,7 +215,7 @@ Public Class UpdaterSchnittstelle
             If Not My.Computer.FileSystem.FileExists((My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\PrileVik\OnlineUpdater6\PrileVikOnlineUpdater6.exe")) Then
                 ' With no updater found, DontUSeUpdater is written as True unless it already reads
                 ' True, and the result stays False.
-                If Not (My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\" & My.Application.Info.Title, "DontUSeUpdater", "") = True) Then
+                If Not (My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\" & My.Application.Info.Title, "DontUSeUpdater", False) = True) Then
                     IOUisVorhanden = False
                     My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PrileVik\" & My.Application.Info.Title, "DontUSeUpdater", True)
                 End If
