@@ -12,6 +12,7 @@ Public Class StartTests
         Assert.AreEqual(3, Main.lvInstalled.Items.Count)
         Assert.AreEqual(Language.strGBLocal & " (3)", Main.gbLocal.Text)
         Assert.AreEqual(6, Main.tcToolbox.TabPages.Count)
+        Assert.AreEqual(New Drawing.Size(920, 640), Main.ClientSize)
         Assert.That(www.PrileVik.de_DORVALIN_Toolbox_for_Forgotten_Hope_0._7.My.MyProject.Forms.frmAktiveStatus.Visible)
     End Sub
 

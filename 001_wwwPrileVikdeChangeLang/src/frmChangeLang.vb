@@ -3,7 +3,7 @@ Public Class frmChangeLang
     ''' Strips "\Lang" so the toolbox is started from the parent folder of this helper's folder; if
     ''' the path has no "\Lang", the helper's own folder is used.
     ''' </summary>
-    Dim Pfad As String = My.Application.Info.DirectoryPath.Replace("\Lang", "")
+    Dim Pfad As String = My.Application.Info.DirectoryPath.Replace(IO.Path.DirectorySeparatorChar & "Lang", "")
 
     Private Sub frmChangeLang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Die vorhandenen Sprachen werden ermittelt
