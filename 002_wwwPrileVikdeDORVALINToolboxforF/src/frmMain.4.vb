@@ -219,4 +219,17 @@ BC:
 BC:
         Me.tbDebug.Text = "Error: " & Err.Description & vbNewLine & Me.tbDebug.Text
     End Sub
+
+    Private Sub tsmiPixelFighter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPixelFighter.Click
+        On Error GoTo BC
+        Me.tcToolbox.SelectTab(4)
+        Me.wbToolbox.Navigate("http://www.pixelfighter.example")
+        My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\pixelfighter-website.wav")
+        If Err.Number <> 0 Then
+            Me.tbDebug.Text = "Error: " & Err.Description & vbNewLine & Me.tbDebug.Text
+        End If
+        Exit Sub
+BC:
+        Me.tbDebug.Text = "Error: " & Err.Description & vbNewLine & Me.tbDebug.Text
+    End Sub
 End Class

@@ -213,6 +213,18 @@ L2:
         tsmiTalreRix.BackColor = System.Drawing.Color.Black
 
     End Sub
+    Private Sub tsmiPixelFighter_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPixelFighter.MouseHover
+
+        tsmiPixelFighter.ForeColor = System.Drawing.Color.DarkBlue
+        tsmiPixelFighter.BackColor = System.Drawing.Color.OldLace
+
+    End Sub
+    Private Sub tsmiPixelFighter_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPixelFighter.MouseLeave
+
+        tsmiPixelFighter.ForeColor = System.Drawing.Color.White
+        tsmiPixelFighter.BackColor = System.Drawing.Color.Black
+
+    End Sub
     Private Sub tsmiPrileVik_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPrileVik.MouseLeave
 
         tsmiPrileVik.ForeColor = System.Drawing.Color.White

@@ -108,6 +108,7 @@ Partial Class frmMain
         Me.tsmiTalreRix = New System.Windows.Forms.ToolStripMenuItem
         Me.tsmiFHRank = New System.Windows.Forms.ToolStripMenuItem
         Me.tsmiPrileVik = New System.Windows.Forms.ToolStripMenuItem
+        Me.tsmiPixelFighter = New System.Windows.Forms.ToolStripMenuItem
         Me.tsmiFH = New System.Windows.Forms.ToolStripMenuItem
         Me.tsmiHelpMenue = New System.Windows.Forms.ToolStripMenuItem
         Me.tsmiInfo = New System.Windows.Forms.ToolStripMenuItem
@@ -1023,7 +1024,7 @@ Partial Class frmMain
         '
         'tsmiWebbrowser
         '
-        Me.tsmiWebbrowser.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmiShow, Me.tsmiTalreRix, Me.tsmiFHRank, Me.tsmiPrileVik, Me.tsmiFH})
+        Me.tsmiWebbrowser.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsmiShow, Me.tsmiTalreRix, Me.tsmiFHRank, Me.tsmiPrileVik, Me.tsmiPixelFighter, Me.tsmiFH})
         Me.tsmiWebbrowser.ForeColor = System.Drawing.Color.White
         Me.tsmiWebbrowser.Name = "tsmiWebbrowser"
         resources.ApplyResources(Me.tsmiWebbrowser, "tsmiWebbrowser")
@@ -1055,6 +1056,13 @@ Partial Class frmMain
         resources.ApplyResources(Me.tsmiPrileVik, "tsmiPrileVik")
         Me.tsmiPrileVik.ForeColor = System.Drawing.Color.White
         Me.tsmiPrileVik.Name = "tsmiPrileVik"
+        '
+        'tsmiPixelFighter
+        '
+        Me.tsmiPixelFighter.BackColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.tsmiPixelFighter, "tsmiPixelFighter")
+        Me.tsmiPixelFighter.ForeColor = System.Drawing.Color.White
+        Me.tsmiPixelFighter.Name = "tsmiPixelFighter"
         '
         'tsmiFH
         '
