@@ -59,7 +59,7 @@ T:
             FormSplash1Close(True)
         End If
         If My.Computer.Network.IsAvailable = True Then
-            wbDebug.Navigate("http://203.0.113.10/toolbox/version.txt")
+            wbDebug.Navigate("http://" & My.Settings.FileServer & "/toolbox/version.txt")
         Else
             MsgBox(My.Resources.Language.strMsgBox0, MsgBoxStyle.Exclamation, My.Application.Info.Title)
             pnServer.Enabled = False

@@ -164,7 +164,7 @@ ToolboxAktualisiert:
         If msgBoxResultVariable = MsgBoxResult.Yes Then
             Dim FolderDia As DialogResult = fdb2.ShowDialog()
             If FolderDia = DialogResult.OK Then
-                My.Computer.Network.DownloadFile("http://203.0.113.10/toolbox/DORVALIN_Toolbox_setup.msi", fdb2.SelectedPath & "\DORVALIN_Toolbox_setup.msi", "", "", True, 6000, True)
+                My.Computer.Network.DownloadFile("http://" & My.Settings.FileServer & "/toolbox/DORVALIN_Toolbox_setup.msi", fdb2.SelectedPath & "\DORVALIN_Toolbox_setup.msi", "", "", True, 6000, True)
             End If
             Dim msgBoxResultVariable1 As MsgBoxResult
             msgBoxResultVariable1 = MsgBox(My.Resources.Language.strMsgBox6, MsgBoxStyle.YesNo, My.Application.Info.Title)
@@ -236,9 +236,9 @@ keinRelease:
         lvZwischen = New ListView
         lvZwischen.Items.Clear()
         If MapRoot = "Mappacks" Then
-            lvZwischen = FTP_Lister.List("ftp://203.0.113.10/Mappacks")
+            lvZwischen = FTP_Lister.List("ftp://" & My.Settings.FileServer & "/Mappacks")
         Else
-            lvZwischen = FTP_Lister.List("ftp://203.0.113.10/Mappacks/" & MapRoot)
+            lvZwischen = FTP_Lister.List("ftp://" & My.Settings.FileServer & "/Mappacks/" & MapRoot)
         End If
 
         Call AddFilesToList()

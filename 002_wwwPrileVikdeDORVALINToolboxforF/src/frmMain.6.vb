@@ -51,24 +51,24 @@ Partial Public Class frmMain
                 Download.Show()
                 If MapFile.EndsWith(".rfa") Then
                     If My.Computer.FileSystem.FileExists(tsslLevelFolder.Text & "/" & MapFile) = False Then
-                        Download.FileDownload(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
+                        Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
                     Else
                         Dim Mb As MsgBoxResult
 
                         Mb = MsgBox(My.Resources.Language.strMsgBox10 & MapFile & My.Resources.Language.strMsgBox11, MsgBoxStyle.YesNo, My.Application.Info.Title)
                         If Mb = MsgBoxResult.Yes Then
-                            Download.FileDownload(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
+                            Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
                         End If
                     End If
                 Else
-                    Download.FileDownload(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, True, True)
+                    Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, True, True)
                 End If
 
                 Do Until Download.FileDownloadComplete = True
                     System.Windows.Forms.Application.DoEvents()
                     If Download.HasCanceld = True Then
                         DlHasError = True
-                        tbDebug.Text = FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile & " <- Was canceled..." & vbCrLf & tbDebug.Text
+                        tbDebug.Text = FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile & " <- Was canceled..." & vbCrLf & tbDebug.Text
                     End If
                 Loop
 
@@ -152,17 +152,17 @@ Partial Public Class frmMain
         End If
         If MapFile.EndsWith(".rfa") Then
             If My.Computer.FileSystem.FileExists(tsslLevelFolder.Text & "/" & MapFile) = False Then
-                My.Computer.Network.DownloadFile(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, "", "", True, 60000, True)
+                My.Computer.Network.DownloadFile(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, "", "", True, 60000, True)
             Else
                 Dim Mb As MsgBoxResult
 
                 Mb = MsgBox(My.Resources.Language.strMsgBox10 & MapFile & My.Resources.Language.strMsgBox11, MsgBoxStyle.YesNo, My.Application.Info.Title)
                 If Mb = MsgBoxResult.Yes Then
-                    My.Computer.Network.DownloadFile(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, "", "", True, 60000, True)
+                    My.Computer.Network.DownloadFile(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, "", "", True, 60000, True)
                 End If
             End If
         Else
-            My.Computer.Network.DownloadFile(FTPDownload & "203.0.113.10/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, "", "", True, 60000, True)
+            My.Computer.Network.DownloadFile(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, "", "", True, 60000, True)
 
             If MapFile.EndsWith(".rar") Then
                 Dim Decompressed As Integer

@@ -66,7 +66,7 @@ Partial Public Class frmMain
         Dim Download As New frmDownload
         Download.Show()
 
-        Download.FileDownload("ftp://203.0.113.10/Mappacks/BFPatch/pbweb.rar", tbDownload.Text & "\pbweb.rar", True, True)
+        Download.FileDownload("ftp://" & My.Settings.FileServer & "/Mappacks/BFPatch/pbweb.rar", tbDownload.Text & "\pbweb.rar", True, True)
 
         While Download.FileDownloadComplete = False
             Application.DoEvents()

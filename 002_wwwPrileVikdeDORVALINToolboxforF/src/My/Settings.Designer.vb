@@ -43,6 +43,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        '''<summary>The maker's file server: its listings, downloads and version file.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")> _
+        Public ReadOnly Property FileServer() As String
+            Get
+                Return CType(Me("FileServer"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
