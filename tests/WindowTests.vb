@@ -84,6 +84,26 @@ Public Class WindowTests
     End Sub
 
     <Test>
+    Public Sub FolderDialogsTakeOnlyFittingFolders()
+        My.Computer.Registry.SetValue(ToolboxKey, "GAMEDIR", Game)
+        StartToolbox()
+        Main.tcToolbox.SelectTab(1)
+        Dim other As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(other)
+        Answer()
+        Main.fbd.SelectedPath = other
+        Main.btChooseBF.PerformClick()
+        Assert.That(WasShown(Language.strMsgBox4))
+        Assert.AreEqual(Game, Main.tbBFFolder.Text)
+        Main.fbd3.SelectedPath = Path.Combine(Game, "mods")
+        Main.btChooseDecompressFolder.PerformClick()
+        Assert.That(WasShown("You must choose another folder"))
+        Main.fdbI.SelectedPath = other
+        Main.btDownFolder.PerformClick()
+        Assert.AreEqual(Main.fdbI.SelectedPath, Main.tbDownload.Text)
+    End Sub
+
+    <Test>
     Public Sub InfoDialogEnablesSendingAndCloses()
         StartToolbox()
         Main.tsmiInfo.PerformClick()
