@@ -87,7 +87,7 @@ Partial Public Class frmMain
 
 
                     Dim RecU As Integer
-                    RecU = Shell((My.Application.Info.DirectoryPath & "\unrar.exe") & " e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb", AppWinStyle.NormalFocus, True)
+                    RecU = Shell((My.Application.Info.DirectoryPath & "\unrar.exe") & " e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb" & Chr(34), AppWinStyle.NormalFocus, True)
                     My.Computer.FileSystem.DeleteFile(tbDownload.Text & "\pbweb.rar")
                     RecU = Shell(tbBFFolder.Text & "\pb\pbweb.exe", AppWinStyle.NormalFocus, True)
                     MsgBox(("PunkBuster Update:" & Chr(13)) & My.Resources.Language.strPBEndUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
