@@ -42,7 +42,7 @@ Public Class frmChangeLang
                 On Error GoTo endapp
                 Dim udata As Integer
                 ' End skips FormClosing, so the toolbox is not started twice.
-                udata = Shell(Pfad & "\DORVALIN Toolbox for Forgotten Hope.exe", 1)
+                udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
                 End
             End If
             lbCurrent.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", "")
@@ -60,7 +60,7 @@ endapp:
             MsgBox("Einstellungen gespeichert." & Chr(13) & "Options saved!", MsgBoxStyle.Information, "Choose language / Sprache auswählen...")
             On Error GoTo endapp
             Dim udata As Integer
-            udata = Shell(Pfad & "\DORVALIN Toolbox for Forgotten Hope.exe", 1)
+            udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
             End
         Else
             MsgBox("Sie müssen eine Sprache auswählen!" & Chr(13) & "You must choose a language!", MsgBoxStyle.Exclamation, My.Application.Info.Title)
@@ -76,6 +76,6 @@ endapp:
     Private Sub frmChangeLang_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
         Dim udata As Integer
-        udata = Shell(Pfad & "\DORVALIN Toolbox for Forgotten Hope.exe", 1)
+        udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
     End Sub
 End Class

@@ -332,7 +332,7 @@ error_:
         Dim temp As Integer
         ' Wait is False, so the language tool runs on its own. End then stops this process at
         ' once, without raising form closing events.
-        temp = Shell(My.Application.Info.DirectoryPath & "\Lang\ChangeLang.exe", AppWinStyle.NormalFocus, False)
+        temp = Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "Lang", "ChangeLang.exe"), AppWinStyle.NormalFocus, False)
         End
     End Sub
 
