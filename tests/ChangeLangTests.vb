@@ -49,7 +49,7 @@ Public Class ChangeLangTests
     <Test>
     Public Sub LanguageButtonStartsChangeLangAndEnds()
         Assert.AreEqual(0, RunAlone("Language"))
-        Assert.That(Started(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang", "ChangeLang.exe")))
+        Assert.That(Started(ChangeLangFile))
     End Sub
 
     <Test>

@@ -23,8 +23,10 @@ Public Module Driver
     End Function
 
     ''' <summary>ChangeLang as the Toolbox starts it, from the Lang folder beside the Toolbox.</summary>
+    Public ReadOnly ChangeLangFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang", "ChangeLang.exe")
+
     Public Function OpenChangeLang() As Form
-        Dim program As Reflection.Assembly = Reflection.Assembly.LoadFrom(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang", "ChangeLang.exe"))
+        Dim program As Reflection.Assembly = Reflection.Assembly.LoadFrom(ChangeLangFile)
         Dim window As Form = Activator.CreateInstance(program.GetType("www.PrileVik.de_ChangeLang.frmChangeLang"))
         window.Show()
         Return window
