@@ -70,6 +70,7 @@ Public Class ServerTests
         Assert.That(WasShown(Language.strMsgBox9))
         Assert.That(Not Main.lvServer.FindItemWithText("normandy.rfa").Checked)
         Assert.IsNotNull(Main.lvInstalled.FindItemWithText("normandy.rfa"))
+        Assert.That(Not WasShown(Language.strMsgBox7))
     End Sub
 
     <Test>

@@ -35,6 +35,7 @@ T:
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Stays True while loading runs. Both exits at the end reset it.
         AppIsStarting = True
+        SuppressScriptErrorsOnly()
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\Lang\ChangeLang.exe") = True Then
             Me.btLang.Enabled = True
             Me.btLang.Visible = True

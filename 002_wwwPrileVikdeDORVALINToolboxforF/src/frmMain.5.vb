@@ -300,8 +300,8 @@ failing:
                         Mapname = Mapname.Replace(".rar", ".rfa")
                         fi = lvInstalled.FindItemWithText(Mapname)
                         If fi IsNot Nothing Then
-                            lvServer.FindItemWithText(Mapname.Replace(".rfa", ".rar")).ImageIndex = 2
-                            lvServer.FindItemWithText(Mapname.Replace(".rfa", ".rar")).ToolTipText = My.Resources.Language.strFoundFile
+                            lvServer.FindItemWithText(Mapname1).ImageIndex = 2
+                            lvServer.FindItemWithText(Mapname1).ToolTipText = My.Resources.Language.strFoundFile
                             lvInstalled.FindItemWithText(Mapname).ImageIndex = 4
                             lvInstalled.FindItemWithText(Mapname).ToolTipText = My.Resources.Language.strServerFoundFile
                         Else
