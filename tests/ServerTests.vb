@@ -78,6 +78,17 @@ Public Class ServerTests
         File.WriteAllText(Path.Combine(Levels, "normandy.rfa"), "old")
         Main.btRefreshServer.PerformClick()
         Main.cbFTP.Checked = True
+        ' Ends a download loop that would wait for ever, so that the test fails instead of hanging.
+        Dim rescue As New Timer With {.Interval = 5000}
+        AddHandler rescue.Tick, Sub()
+                                    rescue.Stop()
+                                    Application.OpenForms.OfType(Of frmDownload).First().FileDownloadComplete = True
+                                End Sub
+        rescue.Start()
+        Download({"normandy.rfa"}, DialogResult.No)
+        rescue.Stop()
+        Assert.That(WasShown(Language.strMsgBox9) And Not Application.OpenForms.OfType(Of frmDownload).Any())
+        Assert.AreEqual("old", File.ReadAllText(Path.Combine(Levels, "normandy.rfa")))
         Download({"normandy.rfa"}, DialogResult.Yes)
         Assert.That(WasShown(Language.strMsgBox11))
         Assert.AreEqual("sample map normandy" & vbLf, File.ReadAllText(Path.Combine(Levels, "normandy.rfa")))
@@ -125,19 +136,62 @@ Public Class ServerTests
         Settings.Default("FileServer") = "127.0.0.1:" & CType(silent.LocalEndpoint, Net.IPEndPoint).Port
         Dim cancel As New Timer With {.Interval = 500}
         AddHandler cancel.Tick, Sub()
+                                    Dim window As frmDownload = Application.OpenForms.OfType(Of frmDownload).FirstOrDefault()
+                                    If window Is Nothing Then Return
                                     cancel.Stop()
-                                    Application.OpenForms.OfType(Of frmDownload).First().btCancel.PerformClick()
+                                    window.btCancel.PerformClick()
                                 End Sub
         cancel.Start()
         Try
             Download({"normandy.rfa"})
+            Assert.That(Shown(0).StartsWith("Error"))
+            Assert.That(Main.tbDebug.Text.StartsWith("Error: "))
+            Assert.That(Main.pnServer.Enabled And Main.pnRefreshFolder.Enabled And Not Main.pnDownload.Enabled)
+            Assert.That(Not File.Exists(Path.Combine(Levels, "normandy.rfa")))
+            Answer()
+            cancel.Start()
+            Main.btUpdatePB.PerformClick()
+            Assert.That(WasShown(Language.strPBErrorUpdate))
+            Assert.That(Main.pnServer.Enabled And Main.pnUpdatePunktBuster.Enabled And Main.pnRefreshFolder.Enabled)
         Finally
             silent.Stop()
         End Try
-        Assert.That(Shown(0).StartsWith("Error"))
-        Assert.That(Main.tbDebug.Text.StartsWith("Error: "))
-        Assert.That(Main.pnServer.Enabled And Main.pnRefreshFolder.Enabled And Not Main.pnDownload.Enabled)
-        Assert.That(Not File.Exists(Path.Combine(Levels, "normandy.rfa")))
+    End Sub
+
+    <Test>
+    Public Sub DownloadIntoAMissingFolderSaysSo()
+        Main.btRefreshServer.PerformClick()
+        Main.tbDownload.Text = Path.Combine(Game, "gone")
+        Download({"ardennes.rar"})
+        Assert.That(Shown(0).StartsWith("Error") And Not WasShown(Language.strMsgBox12))
+        Assert.That(Main.pnServer.Enabled And Main.pnRefreshFolder.Enabled)
+    End Sub
+
+    <Test>
+    Public Sub DataTransfersDeliverTheirBytesAndReportFailures()
+        Dim version As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../stubs/fileserver/root/toolbox/version.txt")
+        Dim window As New frmDownload
+        window.Show()
+        window.DataDownload("http://127.0.0.1/toolbox/version.txt", "version")
+        WaitFor(Function() window.DataDownloadComplete)
+        Assert.AreEqual(File.ReadAllBytes(version), window.DownloadedData)
+        window = New frmDownload
+        window.Show()
+        window.DataUpload("http://127.0.0.1/toolbox/", {1})
+        WaitFor(Function() window.DataUploadComplete)
+        Assert.That(window.HasCanceld And window.ErrorText.Contains("501"))
+        Dim transfer As New Up_Download
+        Dim kept As String = Path.Combine(Downloads, "version.txt")
+        File.WriteAllText(kept, "kept")
+        transfer.FileDownload("http://127.0.0.1/toolbox/version.txt", kept, False)
+        WaitFor(Function() transfer.FileDownloadComplete, 2)
+        Assert.AreEqual("kept", File.ReadAllText(kept))
+        transfer.DataDownload("http://127.0.0.1/toolbox/version.txt", "version")
+        WaitFor(Function() transfer.DataDownloadComplete)
+        Assert.AreEqual(File.ReadAllBytes(version), transfer.DownloadedData)
+        transfer.FileUpload(kept, "http://127.0.0.1/toolbox/")
+        WaitFor(Function() transfer.FileUploadComplete)
+        Assert.That(transfer.HasCanceld And transfer.ErrorText.Contains("501"))
     End Sub
 
     <Test>

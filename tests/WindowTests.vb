@@ -18,6 +18,7 @@ Public Class WindowTests
         Assert.That(Update("0.7.0.0", "0.8"))
         Assert.That(Not Update("0.7.0.0", "0.7.0.0"))
         Assert.That(Not Update("0.7.2.0", "0.7.1.9"))
+        Assert.That(Not Update("0.7.0.0", "Not Found"))
     End Sub
 
     <Test>
@@ -65,6 +66,7 @@ Public Class WindowTests
         Assert.AreEqual("FHSW", My.Computer.Registry.GetValue(ToolboxKey, "DefaultMod", ""))
         Main.Dispose()
         StartToolbox()
+        Assert.That(Main.rbFHSW.Checked)
         Assert.AreEqual(Game, Main.tbBFFolder.Text)
         Assert.AreEqual(Game, Main.tbDownload.Text)
         Assert.AreEqual(My.Computer.FileSystem.SpecialDirectories.Desktop, Main.tbDecompressed.Text)

@@ -7,28 +7,28 @@ Public Class frmChangeLang
 
     Private Sub frmChangeLang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Die vorhandenen Sprachen werden ermittelt
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "fr")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "fr")) Then
             cbLang.Items.Add("fr ~ Francais")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "de")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "de")) Then
             cbLang.Items.Add("de ~ Deutsch")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "es")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "es")) Then
             cbLang.Items.Add("es ~ Espanol")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "nl")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "nl")) Then
             cbLang.Items.Add("nl ~ Nederlands")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "no")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "no")) Then
             cbLang.Items.Add("no ~ Norsk")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "it")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "it")) Then
             cbLang.Items.Add("it ~ Italiano")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "fi")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "fi")) Then
             cbLang.Items.Add("fi ~ Suomi (Finnish)")
         End If
-        If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath.Replace("Lang", "sv")) Then
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine(Pfad, "sv")) Then
             cbLang.Items.Add("sv ~ Svenska (Swedish)")
         End If
         ' English is always offered; the sorted list puts it in alphabetical order.

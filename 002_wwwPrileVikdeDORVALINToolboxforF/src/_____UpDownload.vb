@@ -26,6 +26,7 @@ Public Class Up_Download
     Friend ErrorText As String
     Friend ErrorException As String
     Friend HasCanceld As Boolean = False
+    Friend DownloadedData As Byte()
     ''' <summary>
     ''' Upload and download progress both write these strings, so they describe whichever transfer
     ''' reported last.
@@ -40,16 +41,19 @@ Public Class Up_Download
         FileDownloadComplete = False
         HTTPClient = New WebClient()
         Application.DoEvents()
-        ' The existing target is removed only when overwriting is requested.
+        ' The existing target is removed only when overwriting is requested; otherwise it is kept
+        ' and counts as the finished download.
         If VorhandeneUeberschreiben Then
             If My.Computer.FileSystem.FileExists(ZielPfad) Then My.Computer.FileSystem.DeleteFile(ZielPfad)
+        ElseIf My.Computer.FileSystem.FileExists(ZielPfad) Then
+            FileDownloadComplete = True : Exit Sub
         End If
         Try
             ' Only errors raised while starting are caught here; errors during the transfer arrive
             ' later with the completed event.
             HTTPClient.DownloadFileAsync(New Uri(QuellURL), ZielPfad)
         Catch ex As Exception
-            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString))
+            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), ShowErrMessage)
         End Try
 
     End Sub
@@ -63,7 +67,7 @@ Public Class Up_Download
         Try
             HTTPClient.UploadFileAsync(New Uri(ZielURL), QuellDatei)
         Catch ex As Exception
-            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString))
+            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), ShowErrMessage)
         End Try
     End Sub
 
@@ -77,7 +81,7 @@ Public Class Up_Download
         Try
             HTTPClient.DownloadDataAsync(New Uri(QuellURL), UserToken)
         Catch ex As Exception
-            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString))
+            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), ShowErrMessage)
         End Try
 
     End Sub
@@ -91,17 +95,20 @@ Public Class Up_Download
         Try
             HTTPClient.UploadDataAsync(New Uri(ZielURL), Data)
         Catch ex As Exception
-            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString))
+            SetError(ex.Message, If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), ShowErrMessage)
         End Try
     End Sub
 
     Private Sub HTTPClient_DownloadDataCompleted(ByVal sender As Object, ByVal e As System.Net.DownloadDataCompletedEventArgs) Handles HTTPClient.DownloadDataCompleted
+        If e.Error IsNot Nothing Then SetError(e.Error.Message, e.Error.ToString, False)
+        If e.Error Is Nothing And Not e.Cancelled Then DownloadedData = e.Result
         DataDownloadComplete = True
     End Sub
 
     Private Sub HTTPClient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles HTTPClient.DownloadFileCompleted
         ' Also set when the transfer ends by cancel or error, so callers polling this flag must
         ' check HasCanceld as well.
+        If e.Error IsNot Nothing Then SetError(e.Error.Message, e.Error.ToString, False)
         FileDownloadComplete = True
     End Sub
 
@@ -116,13 +123,13 @@ Public Class Up_Download
     End Sub
 
     Private Sub HTTPClient_UploadDataCompleted(ByVal sender As Object, ByVal e As System.Net.UploadDataCompletedEventArgs) Handles HTTPClient.UploadDataCompleted
-        DataUploadComplete = True : HasCanceld = False
+        If e.Error IsNot Nothing Then SetError(e.Error.Message, e.Error.ToString, False)
+        DataUploadComplete = True
     End Sub
 
     Private Sub HTTPClient_UploadFileCompleted(ByVal sender As Object, ByVal e As System.Net.UploadFileCompletedEventArgs) Handles HTTPClient.UploadFileCompleted
-        ' Completion clears HasCanceld, which hides an earlier cancel request once the upload
-        ' finishes.
-        FileUploadComplete = True : HasCanceld = False
+        If e.Error IsNot Nothing Then SetError(e.Error.Message, e.Error.ToString, False)
+        FileUploadComplete = True
     End Sub
 
     Private Sub HTTPClient_UploadProgressChanged(ByVal sender As Object, ByVal e As System.Net.UploadProgressChangedEventArgs) Handles HTTPClient.UploadProgressChanged
@@ -135,7 +142,7 @@ Public Class Up_Download
         Application.DoEvents()
     End Sub
 
-    Private Function GetSpeed(ByVal BytesTransfert As Int32) As String
+    Private Function GetSpeed(ByVal BytesTransfert As Long) As String
         Dim Seconds As Int32 = My.Computer.Clock.TickCount - StartTime
         ' Assigning the Double quotient to an Int32 rounds to whole seconds, e.g. 2600 ms becomes
         ' 3 s, so 3 MB sent gives 1 MB/s.

@@ -24,6 +24,7 @@ Public Class frmDownload
     Friend ErrorException As String
 
     Friend HasCanceld As Boolean = False
+    Friend DownloadedData As Byte()
 
     'HTTP Download deklarieren
     Private WithEvents HTTPClient As WebClient
@@ -42,6 +43,11 @@ Public Class frmDownload
             If My.Computer.FileSystem.FileExists(ZielPfad) Then
                 My.Computer.FileSystem.DeleteFile(ZielPfad)
             End If
+        ElseIf My.Computer.FileSystem.FileExists(ZielPfad) Then
+            ' The existing file is kept and counts as the finished download.
+            FileDownloadComplete = True
+            Me.Close()
+            Exit Sub
         End If
 
         Try
@@ -49,7 +55,7 @@ Public Class frmDownload
         Catch ex As Exception
             ' Only catches errors raised while starting the transfer, such as a bad URI. Errors
             ' during the transfer arrive through the completed events.
-            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString), ShowErrMessage)
         End Try
     End Sub
 
@@ -66,7 +72,7 @@ Public Class frmDownload
         Try
             HTTPClient.UploadFileAsync(New System.Uri(ZielURL), QuellDatei)
         Catch ex As Exception
-            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString), ShowErrMessage)
         End Try
     End Sub
 
@@ -85,7 +91,7 @@ Public Class frmDownload
         Try
             HTTPClient.DownloadDataAsync(New System.Uri(QuellURL), UserToken)
         Catch ex As Exception
-            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString), ShowErrMessage)
         End Try
     End Sub
 
@@ -103,23 +109,26 @@ Public Class frmDownload
         Try
             HTTPClient.UploadDataAsync(New System.Uri(ZielURL), Data)
         Catch ex As Exception
-            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Call SetError(ex.Message, If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString), ShowErrMessage)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Runs on success, cancellation and failure alike, because e.Error and e.Cancelled are not
-    ''' read here.
+    ''' Runs on success, cancellation and failure alike. A failure is kept as an error, with no
+    ''' message box, because the callers report HasCanceld themselves.
     ''' </summary>
     Private Sub HTTPClient_DownloadDataCompleted(ByVal sender As Object, ByVal e As System.Net.DownloadDataCompletedEventArgs) Handles HTTPClient.DownloadDataCompleted
+        If e.Error IsNot Nothing Then Call SetError(e.Error.Message, e.Error.ToString, False)
+        If e.Error Is Nothing And Not e.Cancelled Then DownloadedData = e.Result
         DataDownloadComplete = True
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.DialogResult = If(HasCanceld, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
         Me.Close()
     End Sub
 
     Private Sub HTTPClient_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles HTTPClient.DownloadFileCompleted
+        If e.Error IsNot Nothing Then Call SetError(e.Error.Message, e.Error.ToString, False)
         FileDownloadComplete = True
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.DialogResult = If(HasCanceld, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
         Me.Close()
     End Sub
 
@@ -138,16 +147,16 @@ Public Class frmDownload
     End Sub
 
     Private Sub HTTPClient_UploadDataCompleted(ByVal sender As Object, ByVal e As System.Net.UploadDataCompletedEventArgs) Handles HTTPClient.UploadDataCompleted
+        If e.Error IsNot Nothing Then Call SetError(e.Error.Message, e.Error.ToString, False)
         DataUploadComplete = True
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        HasCanceld = False
+        Me.DialogResult = If(HasCanceld, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
         Me.Close()
     End Sub
 
     Private Sub HTTPClient_UploadFileCompleted(ByVal sender As Object, ByVal e As System.Net.UploadFileCompletedEventArgs) Handles HTTPClient.UploadFileCompleted
+        If e.Error IsNot Nothing Then Call SetError(e.Error.Message, e.Error.ToString, False)
         FileUploadComplete = True
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        HasCanceld = False
+        Me.DialogResult = If(HasCanceld, Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.OK)
         Me.Close()
     End Sub
 
@@ -163,10 +172,7 @@ Public Class frmDownload
         Application.DoEvents()
     End Sub
 
-    ''' <summary>
-    ''' Takes an Integer, so byte counts passed in must stay below 2 GiB.
-    ''' </summary>
-    Private Function GetSpeed(ByVal BytesTransfert As Integer) As String
+    Private Function GetSpeed(ByVal BytesTransfert As Long) As String
         Dim Sekunden As Integer
         Sekunden = (My.Computer.Clock.TickCount - StartTime)
         ' Assigning to an Integer rounds the seconds, so 2600 ms becomes 3. Under half a second it
@@ -227,8 +233,8 @@ Public Class frmDownload
     Private Sub SetError(ByVal ErrTxt As String, ByVal ErrExc As String, Optional ByVal ShowErrMessage As Boolean = True)
         ErrorText = ErrTxt
         ErrorException = ErrExc
-        ' Errors set the cancel flag, so callers handle a failed start the same way as a user
-        ' cancel.
+        ' Errors set the cancel flag, so callers handle a failed start or transfer the same way as
+        ' a user cancel.
         HasCanceld = True
         If ShowErrMessage Then
             MsgBox("Error:" + vbNewLine + ErrTxt + vbNewLine + "Error while:" + vbNewLine + ErrExc, MsgBoxStyle.Critical, "Error...")

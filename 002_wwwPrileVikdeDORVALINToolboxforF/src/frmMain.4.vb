@@ -117,15 +117,16 @@ T:
         Else
             Me.rbFHSW.Enabled = False
         End If
-        ' The selection goes to the first enabled mod in the order DORVALIN, FH, FHSW.
-        If rbDORVALIN.Enabled = True Then
+        ' The selection goes to the first enabled mod in the order DORVALIN, FH, FHSW, unless a
+        ' saved FH or FHSW is enabled.
+        If rbDORVALIN.Enabled = True And Not ((rbFH.Checked And rbFH.Enabled) Or (rbFHSW.Checked And rbFHSW.Enabled)) Then
             rbDORVALIN.Checked = True
         Else
-            If rbFH.Enabled = True Then
+            If rbFH.Enabled = True And Not (rbFHSW.Checked And rbFHSW.Enabled) Then
                 Me.rbFH.Checked = True
                 Me.cbMappacks.Checked = True
-                ' This is reached when FH exists without telemark.rfa. DORVALIN is enabled again
-                ' but left unchecked, and map packs are checked.
+                ' This is reached when FH was saved or exists without telemark.rfa. In the latter
+                ' case DORVALIN is enabled again but left unchecked. Map packs are checked.
                 If NotFullyInstalled = True Then
                     Me.rbDORVALIN.Enabled = True
                     Me.cbSingleMaps.Enabled = True

@@ -78,6 +78,7 @@ cke:
     End Function
 
     Private Function Update(ByVal AktuelleVersion As String, ByVal UpdateVersion As String)
+        On Error GoTo keinRelease
         Dim Punkte As Integer = 0
         Dim Punkte1 As Integer = 0
         Dim Buchstabe As String
@@ -168,7 +169,7 @@ ToolboxAktualisiert:
             End If
             Dim msgBoxResultVariable1 As MsgBoxResult
             msgBoxResultVariable1 = MsgBox(My.Resources.Language.strMsgBox6, MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If msgBoxResultVariable1 = MsgBoxResult.Yes Then
+            If msgBoxResultVariable1 = MsgBoxResult.Yes And FolderDia = DialogResult.OK Then
                 Shell("msiexec.exe /i " & """" & fdb2.SelectedPath & "\DORVALIN_Toolbox_setup.msi" & """", AppWinStyle.NormalFocus)
                 End
             End If

@@ -58,6 +58,8 @@ Partial Public Class frmMain
                         Mb = MsgBox(My.Resources.Language.strMsgBox10 & MapFile & My.Resources.Language.strMsgBox11, MsgBoxStyle.YesNo, My.Application.Info.Title)
                         If Mb = MsgBoxResult.Yes Then
                             Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
+                        Else
+                            Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, False, True)
                         End If
                     End If
                 Else
@@ -112,7 +114,9 @@ Partial Public Class frmMain
                 End If
                 DownloadIsRunning = False
                 'Erste Überprüfung der Dateigröße
-                If MapFile.EndsWith(".rfa") = False Then
+                If Not My.Computer.FileSystem.FileExists(If(MapFile.EndsWith(".rfa"), tsslLevelFolder.Text, DownloadFileType) & "\" & MapFile) Then
+                    ' A canceled or failed download that left no file has nothing to check.
+                ElseIf MapFile.EndsWith(".rfa") = False Then
                     DownloadedFile = My.Computer.FileSystem.GetFileInfo(DownloadFileType & "\" & MapFile)
                     DateiGroesse = DownloadedFile.Length
                     If DateiGroesse <= 0 Then
@@ -131,6 +135,7 @@ Partial Public Class frmMain
                 'Häct der Datei im Download-Manager (Listview) den Haken Weg
                 lvServer.FindItemWithText(MapFile).Checked = False
                 DownloadIsNowRunning = False
+                pbServer.Value = Math.Min(pbServer.Value + ProzessTimes, pbServer.Maximum)
             Else
                 pbServer.Value = pbServer.Value + ProzessTimes
                 MsgBox(MapFile & My.Resources.Language.strMsgBox8)
@@ -202,6 +207,7 @@ DNError:
         'Error-Punkt
         tbDebug.Text = "Error: " & Err.Description & vbCrLf & tbDebug.Text
         DNFehler()
+        DownloadIsNowRunning = False
     End Sub
 
     Private Function IsPlainFileName(ByVal name As String) As Boolean

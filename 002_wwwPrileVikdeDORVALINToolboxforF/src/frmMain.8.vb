@@ -73,7 +73,7 @@ Partial Public Class frmMain
             If Download.HasCanceld = True Then
                 DownloadIsRunning = False
                 DlHasError = True
-                Exit Sub
+                Exit While
             End If
         End While
 
