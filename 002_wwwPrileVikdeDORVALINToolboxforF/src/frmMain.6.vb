@@ -56,11 +56,8 @@ Partial Public Class frmMain
                         Dim Mb As MsgBoxResult
 
                         Mb = MsgBox(My.Resources.Language.strMsgBox10 & MapFile & My.Resources.Language.strMsgBox11, MsgBoxStyle.YesNo, My.Application.Info.Title)
-                        If Mb = MsgBoxResult.Yes Then
-                            Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, True, True)
-                        Else
-                            Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, False, True)
-                        End If
+                        ' No keeps the existing file, which then counts as the finished download.
+                        Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, tsslLevelFolder.Text & "\" & MapFile, Mb = MsgBoxResult.Yes, True)
                     End If
                 Else
                     Download.FileDownload(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, True, True)
