@@ -145,8 +145,8 @@ Public Class Up_Download
     Private Function GetSpeed(ByVal BytesTransfert As Long) As String
         Dim Seconds As Int32 = My.Computer.Clock.TickCount - StartTime
         ' Assigning the Double quotient to an Int32 rounds to whole seconds, e.g. 2600 ms becomes
-        ' 3 s, so 3 MB sent gives 1 MB/s.
-        Seconds = Seconds / 1000
+        ' 3 s, so 3 MB sent gives 1 MB/s. Under half a second counts as 1 s, not 0.
+        Seconds = Math.Max(Seconds / 1000, 1)
         Return GetFileSize(BytesTransfert / Seconds) & "/s"
     End Function
 

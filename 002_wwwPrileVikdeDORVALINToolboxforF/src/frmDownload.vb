@@ -175,10 +175,9 @@ Public Class frmDownload
     Private Function GetSpeed(ByVal BytesTransfert As Long) As String
         Dim Sekunden As Integer
         Sekunden = (My.Computer.Clock.TickCount - StartTime)
-        ' Assigning to an Integer rounds the seconds, so 2600 ms becomes 3. Under half a second it
-        ' becomes 0, and the Double division below then gives an infinite rate rather than an
-        ' exception.
-        Sekunden = Sekunden / 1000
+        ' Assigning to an Integer rounds the seconds, so 2600 ms becomes 3. Under half a second
+        ' counts as 1, so the rate below stays finite.
+        Sekunden = Math.Max(Sekunden / 1000, 1)
 
         Return GetFileSize((BytesTransfert / Sekunden)) + "/s"
 
