@@ -1,7 +1,7 @@
 Imports System.Diagnostics.Process
 Imports System.Net
 
-#Region "OINA / UpDownload"
+#Region "UpDownload"
 Public Class Up_Download
     ''' <summary>
     ''' Each start assigns a new WebClient, and WithEvents moves the handlers to it, so only the
@@ -200,7 +200,7 @@ Public Class Up_Download
 End Class
 #End Region
 
-#Region "OINS / UpdaterSchnittstelle"
+#Region "UpdaterSchnittstelle"
 Public Class UpdaterSchnittstelle
     Dim procID As Int32
 
