@@ -53,7 +53,7 @@ Public Class frmChangeLang
 endapp:
         End
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSetLang.Click
+    Private Sub btSetLang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSetLang.Click
         If cbLang.SelectedItem IsNot Nothing Then
             ' Stores the full item text, e.g. "de ~ Deutsch".
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", cbLang.SelectedItem)

@@ -3,7 +3,7 @@ Partial Public Class frmMain
 
 #Region "Download"
     'Get selected Maps and Downloading them
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDownloadMaps.Click, pnDownload.Click
+    Private Sub btDownloadMaps_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDownloadMaps.Click, pnDownload.Click
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\morse.wav", AudioPlayMode.Background)
         DNRun = True
         pbSchalter.BackgroundImage = My.Resources.regler_download
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         pbSchalter.BackgroundImage = My.Resources.regler_off
         DNRun = False
 
-        Button2_Click(pnRefreshFolder, e)
+        btRefreshInstalled_Click(pnRefreshFolder, e)
     End Sub
 
     Private Sub bwDownloading_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwDownloading.DoWork

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' Shared by three browsers that all drive the same bar and needle, so whichever raises the
     ''' event last sets the shown value.
     ''' </summary>
-    Private Sub wbDebug_ProgressChanged(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles wbToolbox.ProgressChanged, WebBrowser1.ProgressChanged, WebBrowser2.ProgressChanged
+    Private Sub wbToolbox_ProgressChanged(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles wbToolbox.ProgressChanged, WebBrowser1.ProgressChanged, WebBrowser2.ProgressChanged
         pbServer.Style = ProgressBarStyle.Continuous
         Dim CurrentValue As Integer = EventArgs.CurrentProgress
         Dim MaximumValue As Integer = EventArgs.MaximumProgress
@@ -198,7 +198,7 @@ Partial Public Class frmMain
         pnServer.Enabled = True
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPlayBF.Click
+    Private Sub btPlayBF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPlayBF.Click
         ' Any failure in the launch shows a message box and is added to the top of the debug log.
         On Error GoTo error_
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath + "\sound\play-battlefield.wav")
@@ -268,7 +268,7 @@ error_:
         tbDebug.Text = "Error: " & Err.Description & vbCrLf & tbDebug.Text
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.Click
+    Private Sub btChooseDecompressFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.Click
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath + "\sound\options-knoepfe.wav")
         Dim Ergebnis As DialogResult = fbd3.ShowDialog
         If Ergebnis = DialogResult.OK Then
@@ -294,7 +294,7 @@ error_:
             End If
         End If
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbFH.Click, pbFH2.Click
+    Private Sub pbFH_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbFH.Click, pbFH2.Click
         On Error GoTo error_
         tcToolbox.SelectTab(4)
         wbToolbox.Navigate("http://mod-news.example/main.php?mod=FH&module=news&lang=german")
@@ -304,7 +304,7 @@ error_:
 error_:
         tbDebug.Text = "Error: " & Err.Description & vbCrLf & tbDebug.Text
     End Sub
-    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbDORVALIN.Click
+    Private Sub pbDORVALIN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbDORVALIN.Click
         On Error GoTo error_
         tcToolbox.SelectTab(4)
         wbToolbox.Navigate("http://www.clan-site.example")
@@ -315,7 +315,7 @@ error_:
         tbDebug.Text = "Error: " & Err.Description & vbCrLf & tbDebug.Text
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbCALRIVO3.Click, pbCALRIVO2.Click, pbCALRIVO.Click
+    Private Sub pbCALRIVO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbCALRIVO3.Click, pbCALRIVO2.Click, pbCALRIVO.Click
         On Error GoTo error_
         tcToolbox.SelectTab(4)
         wbToolbox.Navigate("http://www.maker-site.example")

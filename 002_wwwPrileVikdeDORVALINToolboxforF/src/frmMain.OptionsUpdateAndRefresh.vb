@@ -8,7 +8,7 @@ Imports System.IO.Packaging
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseBFAuto.Click
+    Private Sub btChooseBFAuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseBFAuto.Click
         On Error GoTo Error1
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\options-knoepfe.wav")
         If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\EA GAMES\Battlefield 1942", "GAMEDIR", "") <> Nothing Then
@@ -179,7 +179,7 @@ keinRelease:
         Return False
     End Function
 
-    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSaveOptions.Click
+    Private Sub btSaveOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSaveOptions.Click
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\options-knoepfe.wav")
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\PrileVik\DORVALIN\Toolbox", "GAMEDIR", tbBFFolder.Text)
         My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\PrileVik\DORVALIN\Toolbox", "DefaultMod", DefaultMod)
@@ -198,7 +198,7 @@ keinRelease:
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRefreshServer.Click, pnServer.Click
+    Private Sub btRefreshServer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRefreshServer.Click, pnServer.Click
         Call Refresh_Server()
     End Sub
 
@@ -262,7 +262,7 @@ failing:
         SLRun = False
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRefreshInstalled.Click, pnRefreshFolder.Click
+    Private Sub btRefreshInstalled_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRefreshInstalled.Click, pnRefreshFolder.Click
         Call Refresh_MapFolder()
     End Sub
 

@@ -32,19 +32,19 @@ Partial Public Class frmMain
         btDownFolder.ForeColor = System.Drawing.Color.White
 
     End Sub
-    Private Sub Button1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btChooseDecompressFolder.MouseDown
+    Private Sub btChooseDecompressFolder_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btChooseDecompressFolder.MouseDown
 
         btChooseDecompressFolder.BackgroundImage = My.Resources.buttton_3_normal
         btChooseDecompressFolder.ForeColor = System.Drawing.Color.Gold
 
     End Sub
-    Private Sub Button1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.MouseHover
+    Private Sub btChooseDecompressFolder_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.MouseHover
 
         btChooseDecompressFolder.BackgroundImage = My.Resources.buttton_3_over
         btChooseDecompressFolder.ForeColor = System.Drawing.Color.Gold
 
     End Sub
-    Private Sub Button1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.MouseLeave
+    Private Sub btChooseDecompressFolder_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChooseDecompressFolder.MouseLeave
 
         btChooseDecompressFolder.BackgroundImage = My.Resources.buttton_3_normal
         btChooseDecompressFolder.ForeColor = System.Drawing.Color.White
@@ -335,13 +335,13 @@ FEHLER:
             wbToolbox.Navigate("http://www.clan-site.example")
         End If
     End Sub
-    Private Sub lbGetFileList_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnServer.MouseDown
+    Private Sub pnServer_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnServer.MouseDown
 
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\dreh-schalter.wav")
         pnServer.BackgroundImage = My.Resources.regler_connect_hover
         pbSchalter.BackgroundImage = My.Resources.regler_connect
     End Sub
-    Private Sub lbGetFileList_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnServer.MouseHover
+    Private Sub pnServer_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnServer.MouseHover
 
         pnServer.BackgroundImage = My.Resources.regler_connect_hover
     End Sub
@@ -375,7 +375,7 @@ FEHLER:
         pnUpdatePunktBuster.BackgroundImage = My.Resources.regler_pb_normal
 
     End Sub
-    Private Sub lbRefreshFolder_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnRefreshFolder.MouseDown
+    Private Sub pnRefreshFolder_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnRefreshFolder.MouseDown
 
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\dreh-schalter.wav")
 
@@ -384,24 +384,24 @@ FEHLER:
 
     End Sub
 
-    Private Sub lbRefreshFolder_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnRefreshFolder.MouseHover
+    Private Sub pnRefreshFolder_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnRefreshFolder.MouseHover
 
         pnRefreshFolder.BackgroundImage = My.Resources.regler_refresh_hover
 
     End Sub
-    Private Sub lbDownload_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnDownload.MouseDown
+    Private Sub pnDownload_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnDownload.MouseDown
 
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\dreh-schalter.wav")
 
         pnDownload.BackgroundImage = My.Resources.regler_download_hover
         pbSchalter.BackgroundImage = My.Resources.regler_download
     End Sub
-    Private Sub lbDownload_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnDownload.MouseHover
+    Private Sub pnDownload_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnDownload.MouseHover
 
         pnDownload.BackgroundImage = My.Resources.regler_download_hover
 
     End Sub
-    Private Sub lbUpdatePunkBuster_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnUpdatePunktBuster.MouseDown
+    Private Sub pnUpdatePunktBuster_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnUpdatePunktBuster.MouseDown
 
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath & "\sound\dreh-schalter.wav")
 
@@ -409,7 +409,7 @@ FEHLER:
         pbSchalter.BackgroundImage = My.Resources.regler_pb
 
     End Sub
-    Private Sub lbUpdatePunkBuster_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnUpdatePunktBuster.MouseHover
+    Private Sub pnUpdatePunktBuster_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnUpdatePunktBuster.MouseHover
 
         pnUpdatePunktBuster.BackgroundImage = My.Resources.regler_pb_hover
     End Sub

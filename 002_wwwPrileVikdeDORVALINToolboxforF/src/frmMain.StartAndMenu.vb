@@ -82,7 +82,7 @@ T:
                     End If
                 End If
             End If
-            Button2_Click(Me.pnRefreshFolder, e)
+            btRefreshInstalled_Click(Me.pnRefreshFolder, e)
         Else
             MsgBox(My.Resources.Language.strMsgBox1, MsgBoxStyle.Information, My.Application.Info.Title)
             ' Used only when the Toolbox has no saved game folder.
