@@ -209,7 +209,7 @@ keinRelease:
         frmAktiveStatus.lbProzent.Text = "0%"
         tmRun.Enabled = True
         frmAktiveStatus.pbStatus.BackgroundImage = My.Resources.Nadel_0
-        i = 0
+        NeedlePercent = 0
         frmWait.Show()
         CheckingForFiles = True
         pbServer.Style = ProgressBarStyle.Continuous

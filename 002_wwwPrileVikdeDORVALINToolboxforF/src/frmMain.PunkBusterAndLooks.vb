@@ -415,14 +415,14 @@ FEHLER:
     End Sub
     Private Sub tmRun_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmRun.Tick
         On Error GoTo FEHLER
-        If i = 100 Then
-            i = 90
+        If NeedlePercent = 100 Then
+            NeedlePercent = 90
             frmAktiveStatus.pbStatus.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\grafix\Nadel-90.png")
         Else
-            i = i + 1
-            frmAktiveStatus.lbProzent.Text = i & "%"
+            NeedlePercent = NeedlePercent + 1
+            frmAktiveStatus.lbProzent.Text = NeedlePercent & "%"
             On Error Resume Next
-            frmAktiveStatus.pbStatus.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\grafix\Nadel-" & i & ".png")
+            frmAktiveStatus.pbStatus.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\grafix\Nadel-" & NeedlePercent & ".png")
             On Error GoTo FEHLER
         End If
         Exit Sub

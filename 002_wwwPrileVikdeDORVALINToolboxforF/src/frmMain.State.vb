@@ -13,7 +13,7 @@ Partial Public Class frmMain
     Public Files2 As Boolean = False
     Public NotFullyInstalled As Boolean = False
     Public FTPDownload As String = "http://"
-    Private i As Integer = 0
+    Private NeedlePercent As Integer = 0
     Public DNRun As Boolean = False
     Public PBRun As Boolean = False
     Public RFRun As Boolean = False
