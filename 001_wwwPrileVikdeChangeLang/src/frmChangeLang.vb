@@ -40,9 +40,8 @@ Public Class frmChangeLang
             ' 7 is No: restart the toolbox and quit without showing the form.
             If Erg1 = 7 Then
                 On Error GoTo endapp
-                Dim udata As Integer
                 ' End skips FormClosing, so the toolbox is not started twice.
-                udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+                Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
                 End
             End If
             lbCurrent.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", "")
@@ -59,8 +58,7 @@ endapp:
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", cbLang.SelectedItem)
             MsgBox("Einstellungen gespeichert." & Chr(13) & "Options saved!", MsgBoxStyle.Information, "Choose language / Sprache auswählen...")
             On Error GoTo endapp
-            Dim udata As Integer
-            udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+            Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
             End
         Else
             MsgBox("Sie müssen eine Sprache auswählen!" & Chr(13) & "You must choose a language!", MsgBoxStyle.Exclamation, My.Application.Info.Title)
@@ -75,7 +73,6 @@ endapp:
     ''' </summary>
     Private Sub frmChangeLang_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
-        Dim udata As Integer
-        udata = Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+        Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
     End Sub
 End Class

@@ -33,13 +33,7 @@ Out:
     End Sub
 
     Private Sub frmInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ApplicationTitle As String
         ' Initialisieren Sie den Text des About-Dialogfelds dynamisch anhand der Titelinformation der aktuellen Assembly.
-        If My.Application.Info.Title <> "" Then
-            ApplicationTitle = My.Application.Info.Title
-        Else
-            ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
-        End If
         LabelProductName.Text = My.Application.Info.ProductName
         LabelVersion.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
         LabelCopyright.Text = My.Application.Info.Copyright

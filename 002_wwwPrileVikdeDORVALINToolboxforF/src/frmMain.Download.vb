@@ -79,7 +79,6 @@ Partial Public Class frmMain
                     DNFehler()
                 Else
                     If MapFile.EndsWith(".rar") = True Then
-                        Dim Decompressed As Integer
                         Dim Mb As MsgBoxResult
 
                         Mb = MsgBox(My.Resources.Language.strMsgBox12 & vbCr & MapFile, MsgBoxStyle.YesNo, My.Application.Info.Title)
@@ -87,23 +86,23 @@ Partial Public Class frmMain
                             If cbSingleMaps.Checked Or cbFHPack.Checked Or cbMappacks.Checked Then
                                 Mb = MsgBox(My.Resources.Language.strMsgBox13, MsgBoxStyle.YesNo, My.Application.Info.Title)
                                 If Mb = MsgBoxResult.Yes Then
-                                    Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tsslLevelFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                                    Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tsslLevelFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                                     MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox14, MsgBoxStyle.Information, My.Application.Info.Title)
                                 Else
-                                    Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                                    Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                                     MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                                 End If
                             ElseIf rbSoundpacks.Checked = True Then
                                 Mb = MsgBox(My.Resources.Language.strMsgBox13, MsgBoxStyle.YesNo, My.Application.Info.Title)
                                 If Mb = MsgBoxResult.Yes Then
-                                    Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & lbArchivesFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                                    Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & lbArchivesFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                                     MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox14, MsgBoxStyle.Information, My.Application.Info.Title)
                                 Else
-                                    Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                                    Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                                     MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                                 End If
                             Else
-                                Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                                Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                                 MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                             End If
                         End If
@@ -167,7 +166,6 @@ Partial Public Class frmMain
             My.Computer.Network.DownloadFile(FTPDownload & My.Settings.FileServer & "/" & MapFolder & "/" & MapFile, DownloadFileType & "\" & MapFile, "", "", True, 60000, True)
 
             If MapFile.EndsWith(".rar") Then
-                Dim Decompressed As Integer
                 Dim Mb As MsgBoxResult
 
                 Mb = MsgBox(My.Resources.Language.strMsgBox12 & vbCr & MapFile, MsgBoxStyle.YesNo, My.Application.Info.Title)
@@ -175,23 +173,23 @@ Partial Public Class frmMain
                     If cbSingleMaps.Checked Or cbFHPack.Checked Or cbMappacks.Checked Then
                         Mb = MsgBox(My.Resources.Language.strMsgBox13, MsgBoxStyle.YesNo, My.Application.Info.Title)
                         If Mb = MsgBoxResult.Yes Then
-                            Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tsslLevelFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                            Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tsslLevelFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                             MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox14, MsgBoxStyle.Information, My.Application.Info.Title)
                         Else
-                            Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                            Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                             MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                         End If
                     ElseIf rbSoundpacks.Checked Then
                         Mb = MsgBox(My.Resources.Language.strMsgBox13, MsgBoxStyle.YesNo, My.Application.Info.Title)
                         If Mb = MsgBoxResult.Yes Then
-                            Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & lbArchivesFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                            Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & lbArchivesFolder.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                             MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox14, MsgBoxStyle.Information, My.Application.Info.Title)
                         Else
-                            Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                            Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                             MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                         End If
                     Else
-                        Decompressed = Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
+                        Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & DownloadFileType & "\" & MapFile & Chr(34) & " " & Chr(34) & tbDecompressed.Text & Chr(34), AppWinStyle.NormalFocus, True, -1)
                         MsgBox(My.Resources.Language.strMsgBox10 & vbCr & MapFile & vbCr & My.Resources.Language.strMsgBox15 & tbDecompressed.Text, MsgBoxStyle.Information, My.Application.Info.Title)
                     End If
                 End If

@@ -78,7 +78,6 @@ Partial Public Class frmMain
                         ' number no larger than 2,147,483,647 bytes, or the call fails.
                         lvItem.SubItems.Add(GetFileSize(Int(item.SubItems(5).Text))) 'Size
                     ElseIf item.SubItems.Count = 12 Then
-                        Dim strTest As String = item.SubItems(5).Text
                         lvItem.SubItems.Add(GetFileSize(Int(item.SubItems(5).Text))) 'Size
                     Else
                         lvItem.SubItems.Add(GetFileSize(Int(item.SubItems(4).Text))) 'Size
@@ -213,7 +212,7 @@ Partial Public Class frmMain
                 WindowState = FormWindowState.Minimized
                 frmAktiveStatus.WindowState = FormWindowState.Minimized
 
-                Dim intDiskFilePortion, temp As Integer
+                Dim intDiskFilePortion As Integer
                 ' InStr counts from 1, so for "C:\Games\BF1942" it returns 3, and Substring(0, 3)
                 ' gives "C:\".
                 intDiskFilePortion = InStr(2, tbBFFolder.Text, "\")
@@ -234,7 +233,7 @@ Partial Public Class frmMain
                 ' Shell with Wait set blocks this thread until the batch ends, and start /wait
                 ' keeps the batch alive until bf1942.exe exits, so the windows are restored only
                 ' after the game closes.
-                temp = Shell(tbBFFolder.Text + "\bf1942-dorvalin.bat", AppWinStyle.NormalFocus, True)
+                Shell(tbBFFolder.Text + "\bf1942-dorvalin.bat", AppWinStyle.NormalFocus, True)
                 WindowState = FormWindowState.Normal
                 frmAktiveStatus.WindowState = FormWindowState.Normal
             Else
@@ -329,10 +328,9 @@ error_:
     Private Sub btLang_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btLang.Click
         My.Computer.Audio.Play(My.Application.Info.DirectoryPath + "\sound\options-knoepfe.wav")
 
-        Dim temp As Integer
         ' Wait is False, so the language tool runs on its own. End then stops this process at
         ' once, without raising form closing events.
-        temp = Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "Lang", "ChangeLang.exe"), AppWinStyle.NormalFocus, False)
+        Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "Lang", "ChangeLang.exe"), AppWinStyle.NormalFocus, False)
         End
     End Sub
 

@@ -160,16 +160,12 @@ cke:
         End If
 
 ToolboxAktualisiert:
-        Dim msgBoxResultVariable As MsgBoxResult
-        msgBoxResultVariable = MsgBox(My.Resources.Language.strMsgBox5, MsgBoxStyle.YesNo, My.Application.Info.Title)
-        If msgBoxResultVariable = MsgBoxResult.Yes Then
+        If MsgBox(My.Resources.Language.strMsgBox5, MsgBoxStyle.YesNo, My.Application.Info.Title) = MsgBoxResult.Yes Then
             Dim FolderDia As DialogResult = fdb2.ShowDialog()
             If FolderDia = DialogResult.OK Then
                 My.Computer.Network.DownloadFile("http://" & My.Settings.FileServer & "/toolbox/DORVALIN_Toolbox_setup.msi", fdb2.SelectedPath & "\DORVALIN_Toolbox_setup.msi", "", "", True, 6000, True)
             End If
-            Dim msgBoxResultVariable1 As MsgBoxResult
-            msgBoxResultVariable1 = MsgBox(My.Resources.Language.strMsgBox6, MsgBoxStyle.YesNo, My.Application.Info.Title)
-            If msgBoxResultVariable1 = MsgBoxResult.Yes And FolderDia = DialogResult.OK Then
+            If MsgBox(My.Resources.Language.strMsgBox6, MsgBoxStyle.YesNo, My.Application.Info.Title) = MsgBoxResult.Yes And FolderDia = DialogResult.OK Then
                 Shell("msiexec.exe /i " & """" & fdb2.SelectedPath & "\DORVALIN_Toolbox_setup.msi" & """", AppWinStyle.NormalFocus)
                 End
             End If

@@ -86,10 +86,9 @@ Partial Public Class frmMain
                 If My.Computer.FileSystem.FileExists(tbDownload.Text & "\pbweb.rar") = True Then
 
 
-                    Dim RecU As Integer
-                    RecU = Shell((My.Application.Info.DirectoryPath & "\unrar.exe") & " e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb" & Chr(34), AppWinStyle.NormalFocus, True)
+                    Shell((My.Application.Info.DirectoryPath & "\unrar.exe") & " e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb" & Chr(34), AppWinStyle.NormalFocus, True)
                     My.Computer.FileSystem.DeleteFile(tbDownload.Text & "\pbweb.rar")
-                    RecU = Shell(tbBFFolder.Text & "\pb\pbweb.exe", AppWinStyle.NormalFocus, True)
+                    Shell(tbBFFolder.Text & "\pb\pbweb.exe", AppWinStyle.NormalFocus, True)
                     MsgBox(("PunkBuster Update:" & Chr(13)) & My.Resources.Language.strPBEndUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
                 Else
                     MsgBox(("Error:" & Chr(13)) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, My.Application.Info.Title)
@@ -290,8 +289,6 @@ Handles WebBrowser1.Navigating, WebBrowser2.Navigating, wbDebug.Navigating, wbDe
         On Error GoTo FEHLER
 
         URL = eventargs.Url
-        Dim frameName As String = eventargs.TargetFrameName
-        Dim cancel As String = CStr(eventargs.Cancel)
 
         If Err.Number <> 0 Then
             tbDebug.Text = "Error: " & Err.Description & vbNewLine & tbDebug.Text
