@@ -37,11 +37,11 @@ Public Class frmChangeLang
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", "") > Nothing Then
             Dim Erg1 As MsgBoxResult
             Erg1 = MsgBox("Es wurde eine Sprache festgelegt, wollen Sie diese ändern?" & Chr(13) & "A language is set, would you change it?", MsgBoxStyle.YesNo, "Choose language / Sprache auswählen...")
-            ' 7 is No: restart the toolbox and quit without showing the form.
-            If Erg1 = 7 Then
+            ' No restarts the toolbox and quits without showing the form.
+            If Erg1 = MsgBoxResult.No Then
                 On Error GoTo endapp
                 ' End skips FormClosing, so the toolbox is not started twice.
-                Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+                Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), AppWinStyle.NormalFocus)
                 End
             End If
             lbCurrent.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", "")
@@ -58,7 +58,7 @@ endapp:
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\PrileVik\DORVALIN\Toolbox\Language", "Settings", cbLang.SelectedItem)
             MsgBox("Einstellungen gespeichert." & Chr(13) & "Options saved!", MsgBoxStyle.Information, "Choose language / Sprache auswählen...")
             On Error GoTo endapp
-            Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+            Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), AppWinStyle.NormalFocus)
             End
         Else
             MsgBox("Sie müssen eine Sprache auswählen!" & Chr(13) & "You must choose a language!", MsgBoxStyle.Exclamation, My.Application.Info.Title)
@@ -73,6 +73,6 @@ endapp:
     ''' </summary>
     Private Sub frmChangeLang_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
-        Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), 1)
+        Shell(Chr(34) & IO.Path.Combine(Pfad, "DORVALIN Toolbox for Forgotten Hope.exe") & Chr(34), AppWinStyle.NormalFocus)
     End Sub
 End Class
