@@ -37,9 +37,8 @@ Partial Public Class frmMain
         ' 2 of 3 gives 66.67 and stores 67.
         Prozent = 100 * CurrentValue / MaximumValue
 
-        ' Caps the value at exactly 100, e.g. 130 - (130 - 100) = 100, so the bar and the needle
-        ' file name never go past 100.
-        If Prozent > 100 Then Prozent = Prozent - (Prozent - 100)
+        ' Caps the value at 100, so the bar and the needle file name never go past 100.
+        If Prozent > 100 Then Prozent = 100
 
         pbServer.Value = Prozent
         frmAktiveStatus.lbProzent.Text = CStr(Prozent) & "%"
