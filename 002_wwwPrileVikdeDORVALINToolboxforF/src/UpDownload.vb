@@ -256,10 +256,10 @@ Public Class UpdaterSchnittstelle
 
     Private Function UpdaterIstVorhanden(ByVal ProgTitel As String, ByVal ProgID As String, ByVal ProgVersion As String, _
                                  ByVal ProgLang As String, ByVal LShortID As String, ByVal ProgInstallPfad As String, _
-                                 ByVal ProgAssembly As String, ByVal IUOVers As Int16) As Boolean
+                                 ByVal ProgAssembly As String, ByVal IOUVers As Int16) As Boolean
         ' Version 6 registers through its separate ProgrammAdd.exe, while version 7 takes /a on
         ' the updater itself.
-        If IUOVers = 6 Then
+        If IOUVers = 6 Then
             ' The title and exe path are quoted because they may contain spaces; the other
             ' arguments are unquoted and must not contain any. With Wait set, Shell blocks until
             ' the process exits.
@@ -274,10 +274,10 @@ Public Class UpdaterSchnittstelle
 #Region "RunUpdate"
     Public Sub RunUpdate(ByVal ProgTitel As String, ByVal ProgID As String, ByVal ProgVersion As String, _
                                  ByVal ProgLang As String, ByVal LShortID As String, ByVal ProgInstallPfad As String, _
-                                 ByVal ProgAssembly As String, ByVal IUOVers As Int16)
+                                 ByVal ProgAssembly As String, ByVal IOUVers As Int16)
         ' Any value other than 6 selects the version 7 path, so this must match the IOUVersion set
         ' by CheckUpdater.
-        If IUOVers = 6 Then
+        If IOUVers = 6 Then
             procID = Shell(My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\PrileVik\OnlineUpdater6\PrileVikOnlineUpdater6.exe /u " & ProgID & " " & ProgVersion & " " & ProgLang & " " & LShortID & " " & Chr(34) & ProgTitel & Chr(34) & " " & Chr(34) & ProgInstallPfad & "\" & ProgAssembly & ".exe" & Chr(34), AppWinStyle.NormalFocus, True)
         Else
             ' /u starts an update run with the same argument order as registration.
@@ -290,8 +290,8 @@ Public Class UpdaterSchnittstelle
 #Region "SetOptions"
     Public Sub SetOptions(ByVal ProgTitel As String, ByVal ProgID As String, ByVal ProgVersion As String, _
                             ByVal ProgLang As String, ByVal LShortID As String, ByVal ProgInstallPfad As String, _
-                            ByVal ProgAssembly As String, ByVal IUOVers As Int16)
-        If IUOVers = 6 Then
+                            ByVal ProgAssembly As String, ByVal IOUVers As Int16)
+        If IOUVers = 6 Then
             procID = Shell(My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\PrileVik\OnlineUpdater6\PrileVikOnlineUpdater6.exe /o " & ProgID & " " & ProgVersion & " " & ProgLang & " " & LShortID & " " & Chr(34) & ProgTitel & Chr(34) & " " & Chr(34) & ProgInstallPfad & "\" & ProgAssembly & ".exe" & Chr(34), AppWinStyle.NormalFocus, True)
         Else
             ' /o opens the updater options for this program with the same argument order.
