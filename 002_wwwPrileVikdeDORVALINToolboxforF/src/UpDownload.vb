@@ -219,7 +219,7 @@ Public Class UpdaterSchnittstelle
         ' Version 7 at the registry path takes precedence; the version 6 install under Program
         ' Files is the fallback.
         If Not My.Computer.FileSystem.FileExists(UpdaterPfad) Then
-            If Not My.Computer.FileSystem.FileExists((My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\PrileVik\OnlineUpdater6\PrileVikOnlineUpdater6.exe")) Then
+            If Not My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.ProgramFiles & "\PrileVik\OnlineUpdater6\PrileVikOnlineUpdater6.exe") Then
                 ' With no updater found, DontUSeUpdater is written as True unless it already reads
                 ' True, and the result stays False.
                 If Not (My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\PrileVik\" & My.Application.Info.Title, "DontUSeUpdater", False) = True) Then

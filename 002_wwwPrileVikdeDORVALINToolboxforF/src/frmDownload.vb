@@ -174,12 +174,12 @@ Public Class frmDownload
 
     Private Function GetSpeed(ByVal BytesTransfert As Long) As String
         Dim Sekunden As Integer
-        Sekunden = (My.Computer.Clock.TickCount - StartTime)
+        Sekunden = My.Computer.Clock.TickCount - StartTime
         ' Assigning to an Integer rounds the seconds, so 2600 ms becomes 3. Under half a second
         ' counts as 1, so the rate below stays finite.
         Sekunden = Math.Max(Sekunden / 1000, 1)
 
-        Return GetFileSize((BytesTransfert / Sekunden)) + "/s"
+        Return GetFileSize(BytesTransfert / Sekunden) + "/s"
 
     End Function
 

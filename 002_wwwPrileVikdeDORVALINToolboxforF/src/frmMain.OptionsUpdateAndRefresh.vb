@@ -106,10 +106,10 @@ cke:
         ElseIf Punkte1 = 0 Then
             UpdateVersion = UpdateVersion & ".0.0.0"
         End If
-        OldVersionPosition = (AktuelleVersion.LastIndexOf(".")) 'Version Position
+        OldVersionPosition = AktuelleVersion.LastIndexOf(".") 'Version Position
         OldVersion = CInt(AktuelleVersion.Substring(OldVersionPosition + 1))
         OldVersionStr = CStr(OldVersion)
-        OldVersionPosition1 = (AktuelleVersion.IndexOf(".")) 'Version Position
+        OldVersionPosition1 = AktuelleVersion.IndexOf(".") 'Version Position
         OldVersion1 = CInt(AktuelleVersion.Remove(OldVersionPosition1 + 1, AktuelleVersion.Length - (OldVersionPosition1 + 1))) '+1 ist der punkt
         OldVersionStr2 = AktuelleVersion.Remove(0, OldVersionPosition1 + 1) '+1 ist der punkt
         OldVersionPosition2 = OldVersionStr2.LastIndexOf(".") 'Version Position
@@ -120,10 +120,10 @@ cke:
         OldVersionStr3 = CStr(OldVersion3)
         OldVersionPosition2 = OldVersionStr2.IndexOf(".") 'Version Position
         OldVersion2 = CInt(OldVersionStr2.Remove(OldVersionPosition2, OldVersionStr3.Length + 1)) ' +1 ist der punkt
-        NewVersionPosition = (UpdateVersion.LastIndexOf(".")) 'Version Position
+        NewVersionPosition = UpdateVersion.LastIndexOf(".") 'Version Position
         NewVersion = CInt(UpdateVersion.Substring(NewVersionPosition + 1))
         NewVersionStr = CStr(NewVersion)
-        NewVersionPosition1 = (UpdateVersion.IndexOf(".")) 'Version Position
+        NewVersionPosition1 = UpdateVersion.IndexOf(".") 'Version Position
         NewVersion1 = CInt(UpdateVersion.Remove(NewVersionPosition1 + 1, UpdateVersion.Length - (NewVersionPosition1 + 1))) '+1 ist der punkt
         NewVersionStr2 = UpdateVersion.Remove(0, NewVersionPosition1 + 1) '+1 ist der punkt
         NewVersionPosition2 = NewVersionStr2.LastIndexOf(".") 'Version Position

@@ -61,7 +61,7 @@ Partial Public Class frmMain
         pnUpdatePunktBuster.Enabled = False
         pnDownload.Enabled = False
         pnRefreshFolder.Enabled = False
-        MsgBox(("PunkBuster Update:" & Chr(13)) & My.Resources.Language.strPBUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
+        MsgBox("PunkBuster Update:" & Chr(13) & My.Resources.Language.strPBUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
 
         Dim Download As New frmDownload
         Download.Show()
@@ -86,17 +86,17 @@ Partial Public Class frmMain
                 If My.Computer.FileSystem.FileExists(tbDownload.Text & "\pbweb.rar") = True Then
 
 
-                    Shell((My.Application.Info.DirectoryPath & "\unrar.exe") & " e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb" & Chr(34), AppWinStyle.NormalFocus, True)
+                    Shell(My.Application.Info.DirectoryPath & "\unrar.exe e " & Chr(34) & tbDownload.Text & "\pbweb.rar" & Chr(34) & " " & Chr(34) & tbBFFolder.Text & "\pb" & Chr(34), AppWinStyle.NormalFocus, True)
                     My.Computer.FileSystem.DeleteFile(tbDownload.Text & "\pbweb.rar")
                     Shell(tbBFFolder.Text & "\pb\pbweb.exe", AppWinStyle.NormalFocus, True)
-                    MsgBox(("PunkBuster Update:" & Chr(13)) & My.Resources.Language.strPBEndUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
+                    MsgBox("PunkBuster Update:" & Chr(13) & My.Resources.Language.strPBEndUpdate, MsgBoxStyle.Information, My.Application.Info.Title)
                 Else
-                    MsgBox(("Error:" & Chr(13)) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, My.Application.Info.Title)
+                    MsgBox("Error:" & Chr(13) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, My.Application.Info.Title)
                     tbDebug.Text = "Error: " & My.Resources.Language.strPBErrorUpdate & vbNewLine & tbDebug.Text
                 End If
             Else
                 My.Computer.FileSystem.DeleteFile(tbDownload.Text & "\pbweb.rar")
-                MsgBox(("Error:" & Chr(13)) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, "Punkbuster UpdateFile not found on Server...")
+                MsgBox("Error:" & Chr(13) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, "Punkbuster UpdateFile not found on Server...")
                 tbDebug.Text = "Error: " & My.Resources.Language.strPBErrorUpdate & vbNewLine & tbDebug.Text & "| " & "Punkbuster UpdateFile not found on Server..."
             End If
 
@@ -113,7 +113,7 @@ L2:
         If My.Computer.FileSystem.FileExists(tbDownload.Text & "\pbweb.rar") = True Then
             My.Computer.FileSystem.DeleteFile(tbDownload.Text & "\pbweb.rar")
         End If
-        MsgBox(("Error:" & Chr(13)) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, My.Application.Info.Title)
+        MsgBox("Error:" & Chr(13) & My.Resources.Language.strPBErrorUpdate & vbNewLine & "Download canceled?", MsgBoxStyle.Exclamation, My.Application.Info.Title)
         tbDebug.Text = "Error: " & My.Resources.Language.strPBErrorUpdate & vbNewLine & tbDebug.Text & vbNewLine & "Download canceled?"
             pnServer.Enabled = True
             pnUpdatePunktBuster.Enabled = True
